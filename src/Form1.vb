@@ -3,8 +3,7 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim writer As IO.StreamWriter
 
-        ' Appends, so each save adds a line rather than replacing the earlier path.
-        writer = My.Computer.FileSystem.OpenTextFileWriter("config.txt", True)
+        writer = My.Computer.FileSystem.OpenTextFileWriter("config.txt", False)
         writer.WriteLine(TextBox1.Text)
         writer.Close()
         MsgBox("Configuration Succesfull")
