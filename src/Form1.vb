@@ -15,8 +15,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        ' Throws if config.txt does not exist.
-        My.Computer.FileSystem.DeleteFile("config.txt")
+        IO.File.Delete("config.txt")
         MsgBox("Success!")
     End Sub
 End Class
