@@ -1,7 +1,7 @@
 Imports Xunit
 
 ' Each test starts the built program in its own folder and drives its windows with xdotool, as a user does.
-Public Class JobTests
+Public Class ConfigurationWindowTests
     Implements IDisposable
 
     Private ReadOnly Folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
